@@ -203,7 +203,8 @@ Imports System.Net
             Dim atc As Net.Mail.Attachment = New Net.Mail.Attachment(getPath())
 
             mail.Attachments.Add(atc)
-            Dim smtp As New SmtpClient("smtp.gmail.com")
+            ' The server is the system.net/mailSettings/smtp/network host and port of the app.config.
+            Dim smtp As New SmtpClient()
 
             Dim basicAuthenticationInfo As New System.Net.NetworkCredential("reports@mail.example", "YOUR_PASSWORD")
             smtp.UseDefaultCredentials = False

@@ -112,10 +112,12 @@ Imports System.ComponentModel
 
             ' addReport to ReportList
             r = New Report(Me)
-            ' The report is filed before any e-mail is sent. A recipient gets it when any one of
-            ' its three report flags is set, not only the duration flag. An exception from a send
-            ' ends run there, so later recipients and the list refresh are skipped.
+            ' The report is filed and its PDF saved before any e-mail is sent, since sendEmail
+            ' attaches that file. A recipient gets it when any one of its three report flags is
+            ' set, not only the duration flag. An exception from a send ends run there, so later
+            ' recipients and the list refresh are skipped.
             ReportList.addReport(r)
+            r.printPDF()
 
             ' send reports to email recipients
             For Each rp As Recipient In RecipientList.recipientsBindingList

@@ -503,6 +503,7 @@ Public Class panConfigTools
         Else
             ul.setPassword(mtbNewUserPass.Text)
         End If
+        ul.setFullname(txtfullName.Text)
         UsersList.addUser(ul)
         If MessageBox.Show("User was added to the system.", "Close", MessageBoxButtons.OK, MessageBoxIcon.Information) = System.Windows.Forms.DialogResult.Yes Then
 
@@ -583,9 +584,10 @@ Public Class panConfigTools
         Dim cu As ControlUnit
         Dim d As Device
 
-        ' The first exact, case-sensitive match is selected and the search stops. Selecting raises
-        ' AfterSelect, which fills the details panel.
-        For Each n As TreeNode In Me.tvSelectDeviceToEdit.Nodes
+        ' The control units under the root, then their devices, are matched. The first exact,
+        ' case-sensitive match is selected and the search stops. Selecting raises AfterSelect,
+        ' which fills the details panel.
+        For Each n As TreeNode In Me.tvSelectDeviceToEdit.Nodes(0).Nodes
             cu = ControlUnitList.getUnitControl(n.Tag)
             If Not cu Is Nothing Then
                 If mtbSearch.Text = cu.getName() Then

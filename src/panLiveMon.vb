@@ -122,11 +122,11 @@ Public Class panLiveMon
         Dim tn As TreeNode = tv.GetNodeAt(e.X, e.Y)
         tv.SelectedNode = tn
         ' Every node, including control units and the root, drags this same image. Which node was
-        ' picked is not passed to the drop.
+        ' picked is not passed to the drop. It goes under the Bitmap format that DragEnter asks for.
         Dim bm As Bitmap = My.Resources.Alarm1
         Dim vmdev As New vMapDevice()
         If tn IsNot Nothing Then
-            tv.DoDragDrop(bm, DragDropEffects.Copy)
+            tv.DoDragDrop(New DataObject(DataFormats.Bitmap, bm), DragDropEffects.Copy)
         End If
     End Sub
 

@@ -155,6 +155,7 @@ Public Class panAutoTesting
     End Sub
     Private Sub swapToListScreen()
         dgvScheduledTests.DataSource = ScheduledTestList.scheduledTestsBindingList
+        AutoTesting.setSelectedScheduleIndex(dgvScheduledTests.CurrentRow.Index)
         TabControl_EditingScheduledTest.Visible = False
         testPanel.Visible = True
     End Sub
@@ -193,7 +194,7 @@ Public Class panAutoTesting
         Dim st As ScheduledTest
 
         Cursor.Current = Cursors.WaitCursor
-        ' Deletes the test at the index last set by RowEnter.
+        ' Deletes the test at the selected index, which follows the grid's current row.
         rowindex = AutoTesting.getSelectedScheduleIndex
 
         st = ScheduledTestList.getScheduledTest(rowindex)
@@ -264,7 +265,6 @@ Public Class panAutoTesting
             st.setSTName(tbScheduleName.Text)
 
             ScheduledTestList.updateScheduledTest(st)
-            dgvScheduledTests.DataSource = ScheduledTestList.scheduledTestsBindingList
 
         End If
     End Sub

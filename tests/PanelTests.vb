@@ -12,10 +12,12 @@ Public Class PanelTests
     End Function
 
     ''' <summary>
-    ''' Gives the shipped control unit a device when it has none.
+    ''' Gives the shipped control unit n devices when it has fewer.
     ''' </summary>
-    Private Shared Sub giveFirstUnitADevice()
-        If ControlUnitList.controlUnitsBindingList(0).attachedDeviceBindingList.Count = 0 Then DevicesList.addDevice(New Device(), ControlUnitList.controlUnitsBindingList(0))
+    Private Shared Sub giveFirstUnitDevices(ByVal n As Integer)
+        Do While ControlUnitList.controlUnitsBindingList(0).attachedDeviceBindingList.Count < n
+            DevicesList.addDevice(New Device(), ControlUnitList.controlUnitsBindingList(0))
+        Loop
     End Sub
 
     Private Shared Function firstDeviceNode(ByVal tv As TreeView) As TreeNode
@@ -82,44 +84,60 @@ Public Class PanelTests
     End Sub
 
     <Fact>
-    Public Sub ScheduledTestIsAddedNamedGivenItsDevicesAndDeleted()
+    Public Sub ScheduledTestsKeepTheirOwnNamesAndDevicesAndTheGridsRowIsEditedAndDeleted()
         Ui.Run(Sub()
-                   giveFirstUnitADevice()
+                   giveFirstUnitDevices(2)
                    Ui.Menu.btnAutoTesting.PerformClick()
                    Dim p As panAutoTesting = Ui.Menu.PanAutoTesting1
-                   Dim count As Integer = ScheduledTestList.getScheduledTestsBindingListCount()
+                   Dim first As Integer = ScheduledTestList.getScheduledTestsBindingListCount()
+                   Dim cu As ControlUnit = ControlUnitList.controlUnitsBindingList(0)
+                   Dim add = Sub(name As String, pick As Func(Of TreeNode, TreeNode))
+                                 Ui.Click(p.btnAddNewScheduledTest)
+                                 Assert.True(p.TabControl_EditingScheduledTest.Visible)
+                                 p.tbScheduleName.Text = name
+                                 Ui.PressEnter(p.tbScheduleName)
+                                 pick(p.tvDevicesToTest.Nodes(0).Nodes(0)).Checked = True
+                                 Ui.PressEnter(p.tvDevicesToTest)
+                                 Ui.Click(p.btnBack1)
+                             End Sub
+                   add("Weekly sweep", Function(unit) unit.Nodes(1))
+                   add("Monthly", Function(unit) unit)
+                   Assert.Equal("Weekly sweep", ScheduledTestList.getScheduledTest(first).getSTName())
+                   Assert.Equal("Monthly", ScheduledTestList.getScheduledTest(first + 1).getSTName())
+                   Assert.Equal({cu.attachedDeviceBindingList(1).getID}, DataBase.getScheduledTests_DevicesForScheduledTest(first).Select(Function(l) l.getDeviceID))
+                   Assert.Empty(DataBase.getScheduledTests_ControlUnitsForScheduledTest(first))
+                   Assert.Equal(cu.attachedDeviceBindingList.Select(Function(d) d.getID), DataBase.getScheduledTests_DevicesForScheduledTest(first + 1).Select(Function(l) l.getDeviceID))
+                   Assert.Equal({cu.getID}, DataBase.getScheduledTests_ControlUnitsForScheduledTest(first + 1).Select(Function(l) l.getCuID))
+
                    Ui.Click(p.btnAddNewScheduledTest)
-                   Assert.Equal(count + 1, ScheduledTestList.getScheduledTestsBindingListCount())
-                   Assert.Equal(count + 1, p.dgvScheduledTests.Rows.Count)
-                   Assert.True(p.TabControl_EditingScheduledTest.Visible)
-
-                   p.tbScheduleName.Text = "Night test"
-                   Ui.PressEnter(p.tbScheduleName)
-                   Assert.Equal("Night test", ScheduledTestList.getScheduledTest(count).getSTName())
-
-                   Dim unitNode As TreeNode = p.tvDevicesToTest.Nodes(0).Nodes(0)
-                   unitNode.Checked = True
-                   Ui.PressEnter(p.tvDevicesToTest)
                    Ui.Click(p.btnBack1)
-                   AutoTesting.setSelectedScheduleIndex(count)
+                   Dim current = Function() CType(p.dgvScheduledTests.CurrentRow.DataBoundItem, ScheduledTest).getSTName
+                   Dim shown As String = current()
                    Ui.Click(p.btnEditSelectedTest)
-                   Assert.Equal("Night test", p.tbScheduleName.Text)
-                   unitNode = p.tvDevicesToTest.Nodes(0).Nodes(0)
-                   Assert.True(unitNode.Checked)
-                   Assert.NotEmpty(unitNode.Nodes)
-                   Assert.All(unitNode.Nodes.Cast(Of TreeNode)(), Sub(n) Assert.True(n.Checked))
-
+                   Assert.Equal(shown, p.tbScheduleName.Text)
                    Ui.Click(p.btnBack1)
-                   AutoTesting.setSelectedScheduleIndex(count)
-                   Ui.Click(p.btnDeleteScheduledTest)
-                   Assert.Equal(count, ScheduledTestList.getScheduledTestsBindingListCount())
+                   p.dgvScheduledTests.CurrentCell = p.dgvScheduledTests.Rows(first).Cells(0)
+                   Ui.Click(p.btnEditSelectedTest)
+                   Assert.Equal("Weekly sweep", p.tbScheduleName.Text)
+                   Dim unitNode As TreeNode = p.tvDevicesToTest.Nodes(0).Nodes(0)
+                   Assert.False(unitNode.Checked)
+                   Assert.Equal(unitNode.Nodes.Cast(Of TreeNode)().Select(Function(n) n.Index = 1), unitNode.Nodes.Cast(Of TreeNode)().Select(Function(n) n.Checked))
+                   Ui.Click(p.btnBack1)
+
+                   For Each row As Integer In {first + 2, first + 1, first}
+                       p.dgvScheduledTests.CurrentCell = p.dgvScheduledTests.Rows(row).Cells(0)
+                       shown = current()
+                       Ui.Click(p.btnDeleteScheduledTest)
+                       Assert.Equal(row, ScheduledTestList.getScheduledTestsBindingListCount())
+                       Assert.DoesNotContain(shown, ScheduledTestList.scheduledTestsBindingList.Select(Function(t) t.getSTName))
+                   Next
                End Sub)
     End Sub
 
     <Fact>
     Public Sub DurationTestShowsItsResultsAndFunctionalTestFilesAReport()
         Ui.Run(Sub()
-                   giveFirstUnitADevice()
+                   giveFirstUnitDevices(1)
                    Ui.Menu.btnCentralisedTesting.PerformClick()
                    Dim p As panCentralisedTesting = Ui.Menu.PanCentralisedTesting1
                    Dim device As TreeNode = firstDeviceNode(p.TreeView1)

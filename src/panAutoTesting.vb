@@ -120,8 +120,9 @@ Public Class panAutoTesting
         dll = DevicesList.getdeviceBindingListSortedByDeviceID
 
         ' ToString lets both the string root tag and the numeric ID tags convert the same way.
+        ' Only device nodes (level 2) hold device IDs; control unit nodes hold their unit's ID.
         deviceIndex = Convert.ToInt32(e.Node.Tag.ToString)
-        If deviceIndex >= 0 Then
+        If deviceIndex >= 0 And e.Node.Level = 2 Then
             d = dll.Item(deviceIndex)
             rtbSelectedDeviceDescription.Text = "deviceListIndex(t) = " & deviceIndex & vbCrLf &
                                                 "DeviceID = " & d.getID & vbCrLf &

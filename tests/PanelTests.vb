@@ -122,6 +122,10 @@ Public Class PanelTests
                    Dim unitNode As TreeNode = p.tvDevicesToTest.Nodes(0).Nodes(0)
                    Assert.False(unitNode.Checked)
                    Assert.Equal(unitNode.Nodes.Cast(Of TreeNode)().Select(Function(n) n.Index = 1), unitNode.Nodes.Cast(Of TreeNode)().Select(Function(n) n.Checked))
+                   p.tvDevicesToTest.SelectedNode = unitNode
+                   Assert.Equal("No device selected", p.rtbSelectedDeviceDescription.Text)
+                   p.tvDevicesToTest.SelectedNode = unitNode.Nodes(1)
+                   Assert.Contains("DevName = " & unitNode.Nodes(1).Text, p.rtbSelectedDeviceDescription.Text)
                    Ui.Click(p.btnBack1)
 
                    For Each row As Integer In {first + 2, first + 1, first}

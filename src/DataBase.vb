@@ -296,9 +296,9 @@ Module DataBase
             Dim o As OleDbConnection = New OleDbConnection(connStr)
             ' OleDb does not match @ parameters by name; it binds them by position. The
             ' AddWithValue calls below must stay in the order the markers appear in this SQL. The
-            ' # delimiters make Jet date literals, and Jet reads that text month first, so the
-            ' current culture's date format has to agree.
-            Dim sqlString As String = "INSERT INTO Devices (id,devName,type,status,batteryLevel,batteryChanged,locationDesc,imgPath,commDate) VALUES  ('" & d.getID & "', @devName,'" & d.getDevType() & "','" & d.getStatus() & "', '" & d.getBatteryLevel & "', #" & d.getBatteryChanged() & "#, @locationDesc, @imgPath, #" & d.getCommissionDate & "#)"
+            ' # delimiters make Jet date literals, written year first whatever the culture, as Jet
+            ' reads them.
+            Dim sqlString As String = "INSERT INTO Devices (id,devName,type,status,batteryLevel,batteryChanged,locationDesc,imgPath,commDate) VALUES  ('" & d.getID & "', @devName,'" & d.getDevType() & "','" & d.getStatus() & "', '" & d.getBatteryLevel & "', #" & d.getBatteryChanged().ToString("yyyy-MM-dd HH:mm:ss", Globalization.CultureInfo.InvariantCulture) & "#, @locationDesc, @imgPath, #" & d.getCommissionDate.ToString("yyyy-MM-dd HH:mm:ss", Globalization.CultureInfo.InvariantCulture) & "#)"
             o.Open()
             sqlInsertDevice = New OleDbCommand(sqlString, o)
             ' If(..., "") stores Nothing as an empty string rather than passing a null value.
@@ -319,7 +319,7 @@ Module DataBase
             Dim o As OleDbConnection = New OleDbConnection(connStr)
             ' The WHERE clause uses the same id that SET writes, so the id column keeps its value.
             ' Parameter order must follow @devName, @locationDesc, @imgPath.
-            Dim sqlString As String = "UPDATE Devices SET id = " & d.getID & ", devName = @devName, type = " & d.getDevType() & ", status = " & d.getStatus() & ", batteryLevel = " & d.getBatteryLevel & ", batteryChanged = #" & d.getBatteryChanged() & "#, locationDesc = @locationDesc, imgPath = @imgPath, commDate = #" & d.getCommissionDate & "# WHERE id=" & d.getID() & ";"
+            Dim sqlString As String = "UPDATE Devices SET id = " & d.getID & ", devName = @devName, type = " & d.getDevType() & ", status = " & d.getStatus() & ", batteryLevel = " & d.getBatteryLevel & ", batteryChanged = #" & d.getBatteryChanged().ToString("yyyy-MM-dd HH:mm:ss", Globalization.CultureInfo.InvariantCulture) & "#, locationDesc = @locationDesc, imgPath = @imgPath, commDate = #" & d.getCommissionDate.ToString("yyyy-MM-dd HH:mm:ss", Globalization.CultureInfo.InvariantCulture) & "# WHERE id=" & d.getID() & ";"
             o.Open()
             sqlInsertDevice = New OleDbCommand(sqlString, o)
             sqlInsertDevice.Parameters.AddWithValue("@devName", If(d.getName(), ""))
@@ -579,7 +579,7 @@ Module DataBase
             Dim o As OleDbConnection = New OleDbConnection(connStr)
             ' The test object is stored as BinaryFormatter bytes and read back by
             ' convertTestFromBytes. Parameter order is @title, then @testAsBytes.
-            Dim sqlString As String = "INSERT INTO Reports (id,dateCreated,[title],percentPassed,testAsBytes) VALUES (" & r.getID() & ", #" & r.getDateCreated() & "#, @title, " & r.getPercentPassed() & ", @testAsBytes)"
+            Dim sqlString As String = "INSERT INTO Reports (id,dateCreated,[title],percentPassed,testAsBytes) VALUES (" & r.getID() & ", #" & r.getDateCreated().ToString("yyyy-MM-dd HH:mm:ss", Globalization.CultureInfo.InvariantCulture) & "#, @title, " & r.getPercentPassed() & ", @testAsBytes)"
             o.Open()
             sqlInsertReport = New OleDbCommand(sqlString, o)
 
@@ -599,7 +599,7 @@ Module DataBase
         Try
             Dim sqlupdateReport As OleDbCommand
             Dim o As OleDbConnection = New OleDbConnection(connStr)
-            Dim sqlString As String = "UPDATE Reports SET id = " & r.getID & ", dateCreated = #" & r.getDateCreated() & "#, [title] = @title, percentPassed = " & r.getPercentPassed() & ", testAsBytes = @testAsBytes " & " WHERE id = " & r.getID() & ";"
+            Dim sqlString As String = "UPDATE Reports SET id = " & r.getID & ", dateCreated = #" & r.getDateCreated().ToString("yyyy-MM-dd HH:mm:ss", Globalization.CultureInfo.InvariantCulture) & "#, [title] = @title, percentPassed = " & r.getPercentPassed() & ", testAsBytes = @testAsBytes " & " WHERE id = " & r.getID() & ";"
 
             o.Open()
             sqlupdateReport = New OleDbCommand(sqlString, o)
@@ -778,7 +778,7 @@ Module DataBase
             ' uID holds the id of the test's user. If getTestUser() returns Nothing, the
             ' NullReferenceException is only logged and nothing is inserted. Parameter order is
             ' @stname, @testType, @testProcedure.
-            Dim sqlString As String = "INSERT INTO ScheduledTests (id, stname, schStartTime, repeatInterval, testType, uID, testProcedure) VALUES (" & s.getID() & ", @stname, #" & s.getScheduledStartTime & "#, " & s.getRepeatInterval() & ", @testType, " & s.getTestUser().getID() & ", @testProcedure)"
+            Dim sqlString As String = "INSERT INTO ScheduledTests (id, stname, schStartTime, repeatInterval, testType, uID, testProcedure) VALUES (" & s.getID() & ", @stname, #" & s.getScheduledStartTime.ToString("yyyy-MM-dd HH:mm:ss", Globalization.CultureInfo.InvariantCulture) & "#, " & s.getRepeatInterval() & ", @testType, " & s.getTestUser().getID() & ", @testProcedure)"
             o.Open()
             sqlInsert = New OleDbCommand(sqlString, o)
             sqlInsert.Parameters.AddWithValue("@stname", If(s.getSTName(), ""))
@@ -797,7 +797,7 @@ Module DataBase
             Dim o As OleDbConnection = New OleDbConnection(connStr)
             ' Unlike the other updates, id is not in the SET list. The same parameter order rule
             ' applies: @stname, @testType, @testProcedure.
-            Dim sqlString As String = "UPDATE ScheduledTests SET stname = @stname, schStartTime = #" & s.getScheduledStartTime & "#, repeatInterval = " & s.getRepeatInterval() & ", testType = @testType, uID = " & s.getTestUser().getID() & ", testProcedure = @testProcedure WHERE id = " & s.getID() & ";"
+            Dim sqlString As String = "UPDATE ScheduledTests SET stname = @stname, schStartTime = #" & s.getScheduledStartTime.ToString("yyyy-MM-dd HH:mm:ss", Globalization.CultureInfo.InvariantCulture) & "#, repeatInterval = " & s.getRepeatInterval() & ", testType = @testType, uID = " & s.getTestUser().getID() & ", testProcedure = @testProcedure WHERE id = " & s.getID() & ";"
             o.Open()
             sqlUpdate = New OleDbCommand(sqlString, o)
             sqlUpdate.Parameters.AddWithValue("@stname", If(s.getSTName(), ""))
@@ -1547,6 +1547,7 @@ Module DataBase
 
             Dim conn As OleDbConnection = New OleDbConnection(connStr)
             conn.Open()
+            o.Connection = conn
             o.ExecuteNonQuery()
             conn.Close()
         Catch ex As Exception

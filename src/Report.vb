@@ -131,7 +131,7 @@ Imports System.Net
         gfx.DrawString(tTest.getStartTime().ToString(), font, XBrushes.Black, 100, 40, XStringFormats.Default)
 
         gfx.DrawString("Test type:", font, XBrushes.Black, 15, 50, XStringFormats.Default)
-        gfx.DrawString("Duration Test", font, XBrushes.Black, 100, 50, XStringFormats.Default)
+        gfx.DrawString(tTest.getTestType(), font, XBrushes.Black, 100, 50, XStringFormats.Default)
 
         gfx.DrawString("Run by user:", font, XBrushes.Black, 15, 60, XStringFormats.Default)
 
@@ -170,8 +170,9 @@ Imports System.Net
         path = "Reports/" & getTitle() & Format(getDateCreated, "MMddyy") & "_" & Format(DateTime.Now, "hhmmss") & ".pdf"
         document.Save(path)
         Dim program As String = "AcroRd32.exe"
-        ' Opens the saved file with AcroRd32.exe, which the shell must be able to find.
-        Dim processStartInfo As New ProcessStartInfo(program, getPath())
+        ' Opens the saved file with AcroRd32.exe, which the shell must be able to find. The path is
+        ' quoted, since the title may hold spaces.
+        Dim processStartInfo As New ProcessStartInfo(program, """" & getPath() & """")
         Dim process As New Process
 
         process.StartInfo = processStartInfo
@@ -203,10 +204,11 @@ Imports System.Net
             Dim atc As Net.Mail.Attachment = New Net.Mail.Attachment(getPath())
 
             mail.Attachments.Add(atc)
-            ' The server is the system.net/mailSettings/smtp/network host and port of the app.config.
+            ' The server and its account are the system.net/mailSettings/smtp/network host, port,
+            ' userName and password of the app.config.
             Dim smtp As New SmtpClient()
 
-            Dim basicAuthenticationInfo As New System.Net.NetworkCredential("reports@mail.example", "YOUR_PASSWORD")
+            Dim basicAuthenticationInfo As System.Net.ICredentialsByHost = smtp.Credentials
             smtp.UseDefaultCredentials = False
             smtp.Credentials = basicAuthenticationInfo
             smtp.EnableSsl = True
@@ -214,7 +216,7 @@ Imports System.Net
             mail = Nothing
         Catch ex As Exception
             ' Every failure ends here and is only written to the console. The caller is not told.
-            Console.WriteLine("Automated email not sent.", ex)
+            Console.WriteLine("Automated email not sent. " & ex.Message)
         End Try
     End Sub
 End Class

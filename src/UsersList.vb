@@ -157,12 +157,11 @@ Module UsersList
             Dim d1 As User = CType(a, User)
             Dim d2 As User = CType(b, User)
 
-            ' Only the first character's code value is compared, so the order is case-sensitive
-            ' with all capitals before lower case. Names sharing a first letter count as equal. An
-            ' empty or null username throws.
-            If ToInt32(d1.getUsername().Chars(0)) > ToInt32(d2.getUsername().Chars(0)) Then
+            ' Whole names are compared by character code, so the order is case-sensitive with all
+            ' capitals before lower case.
+            If String.CompareOrdinal(d1.getUsername(), d2.getUsername()) > 0 Then
                 Return 1
-            ElseIf ToInt32(d1.getUsername().Chars(0)) < ToInt32(d2.getUsername().Chars(0)) Then
+            ElseIf String.CompareOrdinal(d1.getUsername(), d2.getUsername()) < 0 Then
                 Return -1
             Else
                 Return 0

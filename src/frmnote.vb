@@ -1,5 +1,5 @@
 ''' <summary>
-''' Both buttons only hide the form, so it stays available for reuse.
+''' Continue only hides the form, so it stays available for reuse; Quit ends the program.
 ''' </summary>
 Public Class frmnote
 
@@ -8,7 +8,7 @@ Public Class frmnote
     End Sub
 
     Private Sub cmdquit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdquit.Click
-        Me.Hide()
+        Application.[Exit]()
     End Sub
 
 End Class

@@ -242,13 +242,13 @@ Public Class panAutoTesting
         AutoTesting.setSelectedScheduleIndex(e.RowIndex)
 
     End Sub
-    Private Sub dgvScheduledTests_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles dgvScheduledTests.KeyPress
+    Private Sub dtpNextScheduledTest_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles dtpNextScheduledTest.KeyPress
         Dim st As ScheduledTest
 
         If e.KeyChar = vbCr Or e.KeyChar = ChrW(Keys.Enter) Then
 
             st = ScheduledTestList.getScheduledTest(AutoTesting.getSelectedScheduleIndex)
-            ' Enter in the grid stores the date picker's value into the selected test.
+            ' Enter in the date picker stores its value into the selected test.
             st.setScheduledStartTime(dtpNextScheduledTest.Value)
 
             ScheduledTestList.updateScheduledTest(st)

@@ -155,6 +155,7 @@ Public Class panCentralisedTesting
         Loading.Show()
         Dim tr As New Test("Manual Functional Test", getSelectedFuncTestDeviceList)
         tr.run()
+        swapToTestResultsScreen(tr)
         Loading.Hide()
     End Sub
 

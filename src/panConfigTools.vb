@@ -93,9 +93,9 @@ Public Class panConfigTools
         For Each row In ControlUnitList.controlUnitsBindingList
             cbAttToCU.Items.Add(row.getName())
         Next
-        ' Index 0 needs at least one control unit in the list. Status and type reset to their
+        ' The first control unit is chosen when there is one. Status and type reset to their
         ' first items.
-        cbAttToCU.SelectedIndex = 0
+        If cbAttToCU.Items.Count > 0 Then cbAttToCU.SelectedIndex = 0
         cbStatus.SelectedIndex = 0
         cbDeviceType.SelectedIndex = 0
     End Sub
@@ -426,8 +426,7 @@ Public Class panConfigTools
     End Sub
     'on key press --> update device in database.
     Private Sub cbStatus_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles cbStatus.KeyPress
-        ' As in mtbDeviceName_KeyPress, the SelectedIndex check does not gate an Enter press.
-        If e.KeyChar = ChrW(Keys.Return) Or e.KeyChar = Chr(Keys.Enter) And cbStatus.SelectedIndex > -1 Then
+        If (e.KeyChar = ChrW(Keys.Return) Or e.KeyChar = Chr(Keys.Enter)) And cbStatus.SelectedIndex > -1 Then
             tvSelectDeviceToEdit.Focus()
             Dim cunit As ControlUnit
             Dim dev As Device = DevicesList.deviceBindingList(tvSelectDeviceToEdit.SelectedNode.Tag)
@@ -444,7 +443,7 @@ Public Class panConfigTools
     End Sub
     'on key press --> update device in database.
     Private Sub cbDeviceType_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles cbDeviceType.KeyPress
-        If e.KeyChar = ChrW(Keys.Return) Or e.KeyChar = Chr(Keys.Enter) And cbDeviceType.SelectedIndex > -1 Then
+        If (e.KeyChar = ChrW(Keys.Return) Or e.KeyChar = Chr(Keys.Enter)) And cbDeviceType.SelectedIndex > -1 Then
             tvSelectDeviceToEdit.Focus()
             Dim cunit As ControlUnit
             Dim dev As Device = DevicesList.deviceBindingList(tvSelectDeviceToEdit.SelectedNode.Tag)
@@ -476,7 +475,7 @@ Public Class panConfigTools
 
     End Sub
     Private Sub cbCUStatus_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles cbCUStatus.KeyPress
-        If e.KeyChar = ChrW(Keys.Return) Or e.KeyChar = Chr(Keys.Enter) And cbCUStatus.SelectedIndex > -1 Then
+        If (e.KeyChar = ChrW(Keys.Return) Or e.KeyChar = Chr(Keys.Enter)) And cbCUStatus.SelectedIndex > -1 Then
             System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.WaitCursor
             tvSelectDeviceToEdit.Focus()
             Dim cu As ControlUnit = ControlUnitList.controlUnitsBindingList(tvSelectDeviceToEdit.SelectedNode.Tag)
@@ -491,15 +490,15 @@ Public Class panConfigTools
 
     Private Sub btnAddUser_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnAddUser.Click
         Dim ul As New User()
-        ' Empty fields fall back to fixed defaults, so a user is always added even with blank
-        ' input.
+        ' An empty user name falls back to a fixed default. A user is added only with a password.
         If mtbNewUserName.Text = "" Then
             ul.setUsername("default user name")
         Else
             ul.setUsername(mtbNewUserName.Text)
         End If
         If mtbNewUserPass.Text = "" Then
-            ul.setPassword("password")
+            MsgBox("Please enter a password for the new user.")
+            Exit Sub
         Else
             ul.setPassword(mtbNewUserPass.Text)
         End If
@@ -563,9 +562,13 @@ Public Class panConfigTools
         Dim username As String, userID As Integer, user As User
 
         username = lblusernameDelete.Text
-        ' A successful search must have run first, because the label text is converted to Integer.
-        ' The searches call getUser with a list position, so passing the ID here relies on it
-        ' equalling that position.
+        ' A successful search must have run first, as it fills the ID label. The searches call
+        ' getUser with a list position, so passing the ID here relies on it equalling that
+        ' position.
+        If lbluserID.Text = "" Then
+            MsgBox("User not found")
+            Exit Sub
+        End If
         userID = lbluserID.Text
         user = UsersList.getUser(userID)
         UsersList.deleteUser(user)

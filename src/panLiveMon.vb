@@ -63,6 +63,8 @@ Public Class panLiveMon
     End Function
 
     Private Sub btnEditViewMap_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEditViewMap.Click
+        ' With no map at the selected index, as when there are no maps, there is nothing to show.
+        If Me.selectedMapIndex >= MapList.getMapsBindingListCount() Then Exit Sub
         Me.populateMapEditor()
         Me.setSinglePanelVisible(Me.panMapEditor)
     End Sub
@@ -72,6 +74,8 @@ Public Class panLiveMon
         Dim selectedMap As Map = MapList.mapsBindingList.Item(selectedMapIndex)
         Me.populateTreeView(Me.tvMappableObjects)
         Me.pbMapImage.BackgroundImage = selectedMap.getImg()
+        ' Devices dropped on another map are not shown on this one.
+        Me.pbMapImage.Image = Nothing
     End Sub
 
     Private Sub populateTreeView(ByRef tv As TreeView)
@@ -144,13 +148,16 @@ Public Class panLiveMon
         Dim g As Graphics
         Dim x As Integer
         Dim y As Integer
-        g = p.CreateGraphics()
-        ' DragEventArgs X and Y are screen coordinates, so the form location and fixed offsets are
-        ' subtracted to get a point inside pbMapImage. The offsets hold only for the current
-        ' layout.
-        x = e.X - frmmenu.Location.X - 310
-        y = e.Y - frmmenu.Location.Y - 92
+        ' The device is drawn on a layer over the map, the picture box's Image, so that a repaint
+        ' keeps it.
+        If p.Image Is Nothing Then p.Image = New Bitmap(p.ClientSize.Width, p.ClientSize.Height)
+        g = Graphics.FromImage(p.Image)
+        ' DragEventArgs X and Y are screen coordinates, turned into a point inside pbMapImage.
+        x = p.PointToClient(New Point(e.X, e.Y)).X
+        y = p.PointToClient(New Point(e.X, e.Y)).Y
         g.DrawImage(e.Data.GetData(DataFormats.Bitmap), New Point(x, y))
+        g.Dispose()
+        p.Invalidate()
     End Sub
 
     Private Sub btnUploadNewImage_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnUploadNewImage.Click
@@ -169,6 +176,8 @@ Public Class panLiveMon
     End Sub
 
     Private Sub btnDeleteMap_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDeleteMap.Click
+        ' With no map at the selected index, as after the last map was deleted, nothing is deleted.
+        If Me.selectedMapIndex >= MapList.getMapsBindingListCount() Then Exit Sub
         Dim selectedMap = MapList.mapsBindingList.Item(Me.selectedMapIndex)
         MapList.deleteMap(selectedMap)
         Me.dgvMapChoice.DataSource = MapList.mapsBindingList

@@ -63,6 +63,12 @@ Namespace Global.System.Data.OleDb
             Parameters = New OleDbParameterCollection(command)
         End Sub
 
+        Public WriteOnly Property Connection As OleDbConnection
+            Set(ByVal value As OleDbConnection)
+                command.Connection = value.sqlite
+            End Set
+        End Property
+
         Public Function ExecuteNonQuery() As Integer
             Return command.ExecuteNonQuery()
         End Function

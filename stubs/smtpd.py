@@ -32,6 +32,7 @@ def make_certificate():
 
 
 def accept_login(server, session, envelope, mechanism, auth_data):
+    print("login " + auth_data.login.decode(), flush=True)
     return AuthResult(success=True)
 
 

@@ -44,6 +44,8 @@ Public Class ConfigToolsTests
         Ui.Run(Sub()
                    open()
                    Assert.Contains("User was added to the system.", addUser("ida", "pw-ida", "Ida Inspector"))
+                   Assert.Contains("Please enter a password for the new user.", addUser("nopass", "", "No Password"))
+                   Assert.DoesNotContain(UsersList.usersBindingList, Function(u) u.getUsername() = "nopass")
 
                    panel.txtusername.Text = "ida"
                    Ui.Click(panel.Button2)
@@ -80,6 +82,7 @@ Public Class ConfigToolsTests
                    For i As Integer = 0 To users.Count - 1
                        Assert.Equal(i, users(i).getID())
                    Next
+                   Assert.Contains("User not found", Ui.Answering(Sub() Ui.Click(panel.cmddelete)))
                End Sub)
     End Sub
 
@@ -175,6 +178,15 @@ Public Class ConfigToolsTests
                    Assert.Equal(units - 1, ControlUnitList.controlUnitsBindingList.Count)
                    Assert.Equal(-1, DevicesList.getDevice(d.getID()).getStatus())
                    Assert.Equal(units - 1, panel.tvSelectDeviceToEdit.Nodes(0).Nodes.Count)
+
+                   Dim shipped As ComponentModel.BindingList(Of ControlUnit) = ControlUnitList.controlUnitsBindingList
+                   ControlUnitList.controlUnitsBindingList = New ComponentModel.BindingList(Of ControlUnit)()
+                   Try
+                       panel.prepareGbDeviceAddEditDelete()
+                       Assert.Empty(panel.tvSelectDeviceToEdit.Nodes(0).Nodes)
+                   Finally
+                       ControlUnitList.controlUnitsBindingList = shipped
+                   End Try
                End Sub)
     End Sub
 End Class

@@ -126,7 +126,14 @@ Public Class PanelTests
                    Assert.Equal("No device selected", p.rtbSelectedDeviceDescription.Text)
                    p.tvDevicesToTest.SelectedNode = unitNode.Nodes(1)
                    Assert.Contains("DevName = " & unitNode.Nodes(1).Text, p.rtbSelectedDeviceDescription.Text)
+                   Dim start As New Date(2027, 3, 4, 9, 0, 0)
+                   p.dtpNextScheduledTest.Value = start
+                   Ui.PressEnter(p.dtpNextScheduledTest)
+                   Assert.Equal(start, ScheduledTestList.getScheduledTest(first).getScheduledStartTime())
                    Ui.Click(p.btnBack1)
+                   p.dgvScheduledTests.CurrentCell = p.dgvScheduledTests.Rows(first + 1).Cells(0)
+                   Ui.PressEnter(p.dgvScheduledTests)
+                   Assert.NotEqual(start, ScheduledTestList.getScheduledTest(first + 1).getScheduledStartTime())
 
                    For Each row As Integer In {first + 2, first + 1, first}
                        p.dgvScheduledTests.CurrentCell = p.dgvScheduledTests.Rows(row).Cells(0)
@@ -162,6 +169,8 @@ Public Class PanelTests
                    firstDeviceNode(p.tvDevicesToTestFunc).Checked = True
                    Ui.Click(p.btnStartFunctionalTest)
                    Assert.Equal(reports + 1, ReportList.getReportsBindingListCount())
+                   Assert.True(p.panTestResults.Visible)
+                   Assert.EndsWith("% Pass", p.labOverallResult.Text)
                End Sub)
     End Sub
 
@@ -196,8 +205,13 @@ Public Class PanelTests
                    invoke(p.pbMapImage, "OnDragEnter", drag)
                    Assert.Equal(DragDropEffects.Copy, drag.Effect)
                    invoke(p.pbMapImage, "OnDragDrop", drag)
+                   Assert.NotNull(p.pbMapImage.Image)
 
                    Ui.Click(p.btnDeleteMap)
+                   Assert.Equal(count, MapList.getMapsBindingListCount())
+                   p.setSelectedMapIndex(count)
+                   Ui.Click(p.btnDeleteMap)
+                   Ui.Click(p.btnEditViewMap)
                    Assert.Equal(count, MapList.getMapsBindingListCount())
                End Sub)
     End Sub

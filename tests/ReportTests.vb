@@ -33,7 +33,15 @@ Public Class ReportTests
                    Assert.Equal(reports + 1, ReportList.getReportsBindingListCount())
                    Assert.Equal("50% Pass", ReportList.getReport(reports).getTest().getCompletionStatus())
 
+                   Dim viewed As String = "AcroRd32 stand-in: open " & t.getReport().getPath()
+                   For i As Integer = 1 To 50
+                       If File.Exists("/tmp/weltezo-viewer.log") AndAlso File.ReadAllText("/tmp/weltezo-viewer.log").Contains(viewed) Then Exit For
+                       Threading.Thread.Sleep(100)
+                   Next
+                   Assert.Contains(viewed, File.ReadAllText("/tmp/weltezo-viewer.log"))
+
                    Dim text As String = pdfText(t.getReport().getPath())
+                   Assert.Contains("Manual Duration Test", text)
                    Assert.Contains("Good devices (1)", text)
                    Assert.Contains("Device name: Hall detector", text)
                    Assert.Contains("Failed devices(1)", text)

@@ -1010,8 +1010,8 @@ Module DataBase
 
     ''' <summary>
     ''' Deletes a control unit with the same renumbering as deleteUser, using a two-second pause.
-    ''' ControlUnits_Devices and ScheduledTests_ControlUnits rows that refer to unit ids are not
-    ''' changed here.
+    ''' ControlUnits_Devices rows follow their renumbered unit; ScheduledTests_ControlUnits rows
+    ''' that refer to unit ids are not changed here.
     ''' </summary>
     Public Sub deleteControlUnit(ByVal c As ControlUnit)
         Try
@@ -1049,7 +1049,12 @@ Module DataBase
                 ControlUnitList.refreshControlUnitsBindingList()
                 While (numOfDeletes >= 1)
                     Dim cu As ControlUnit = CType(listForResettingSecondTime.Item(numOfDeletes - 1), ControlUnit)
+                    Dim oldID As Integer = cu.getID()
                     ControlUnitList.addControlUnit(cu)
+                    Dim sqlMoveDevices As New OleDbCommand("UPDATE ControlUnits_Devices SET cuID = @newID WHERE cuID = @oldID;", o)
+                    sqlMoveDevices.Parameters.AddWithValue("@newID", cu.getID())
+                    sqlMoveDevices.Parameters.AddWithValue("@oldID", oldID)
+                    sqlMoveDevices.ExecuteNonQuery()
                     numOfDeletes -= 1
                 End While
             Else

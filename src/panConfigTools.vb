@@ -365,9 +365,11 @@ Public Class panConfigTools
             Else
                 Dim cunit As ControlUnit = ControlUnitList.controlUnitsBindingList(tvSelectDeviceToEdit.SelectedNode.Tag)
 
-                ' Every attached device is removed before the control unit itself.
+                ' Every attached device, and its link to the unit, is removed before the control
+                ' unit itself.
                 For Each dev As Device In cunit.attachedDeviceBindingList
                     DevicesList.deleteDevice(dev)
+                    ControlUnits_DevicesList.deleteControlUnit_Devices(DataBase.getControlUnits_DevicesForDevice(dev.getID()))
                 Next
                 ControlUnitList.deleteControlUnit(cunit)
                 prepareGbDeviceAddEditDelete()

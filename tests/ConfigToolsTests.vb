@@ -179,6 +179,16 @@ Public Class ConfigToolsTests
                    Assert.Equal(-1, DevicesList.getDevice(d.getID()).getStatus())
                    Assert.Equal(units - 1, panel.tvSelectDeviceToEdit.Nodes(0).Nodes.Count)
 
+                   Dim a As ControlUnit = newUnit()
+                   addDevice(a)
+                   Dim b As ControlUnit = newUnit()
+                   addDevice(b)
+                   Dim bDevice As Integer = DevicesList.deviceBindingList.Last().getID()
+                   panel.tvSelectDeviceToEdit.SelectedNode = unitNode(unit(a.getID()))
+                   Ui.Answering(Sub() Ui.Click(panel.btnDeleteSelected))
+                   Assert.Equal({bDevice}, deviceNodes(unit(a.getID())))
+                   Assert.Empty(deviceNodes(newUnit()))
+
                    Dim shipped As ComponentModel.BindingList(Of ControlUnit) = ControlUnitList.controlUnitsBindingList
                    ControlUnitList.controlUnitsBindingList = New ComponentModel.BindingList(Of ControlUnit)()
                    Try

@@ -813,7 +813,7 @@ Module DataBase
     ''' <summary>
     ''' Deletes a scheduled test with the same renumbering as deleteUser, using a two-second pause.
     ''' Only ScheduledTests rows are removed here. Rows in ScheduledTests_Devices and
-    ''' ScheduledTests_ControlUnits that point at the old ids are not touched.
+    ''' ScheduledTests_ControlUnits follow their renumbered test.
     ''' </summary>
     Public Sub deleteScheduledTest(ByVal s As ScheduledTest)
         Try
@@ -852,7 +852,16 @@ Module DataBase
                 ScheduledTestList.refreshScheduledTestsBindingList()
                 While (numOfDeletes >= 1)
                     Dim st As ScheduledTest = CType(listForResettingSecondTime.Item(numOfDeletes - 1), ScheduledTest)
+                    Dim oldID As Integer = st.getID()
                     ScheduledTestList.addScheduledTest(st)
+                    For Each linkTable As String In {"ScheduledTests_Devices", "ScheduledTests_ControlUnits"}
+                        Dim sqlMoveLinks As New OleDbCommand("UPDATE " & linkTable & " SET scheduledTestID = @newID WHERE scheduledTestID = @oldID;", o)
+                        sqlMoveLinks.Parameters.AddWithValue("@newID", st.getID())
+                        sqlMoveLinks.Parameters.AddWithValue("@oldID", oldID)
+                        sqlMoveLinks.ExecuteNonQuery()
+                    Next
+                    ScheduledTests_DevicesList.refreshScheduledTests_DevicesBindingList()
+                    ScheduledTests_ControlUnitsList.refreshScheduledTests_ControlUnitsBindingList()
                     numOfDeletes -= 1
                 End While
             Else
@@ -1055,6 +1064,7 @@ Module DataBase
                     sqlMoveDevices.Parameters.AddWithValue("@newID", cu.getID())
                     sqlMoveDevices.Parameters.AddWithValue("@oldID", oldID)
                     sqlMoveDevices.ExecuteNonQuery()
+                    ControlUnits_DevicesList.refreshControlUnits_DevicesBindingList()
                     numOfDeletes -= 1
                 End While
             Else

@@ -200,6 +200,13 @@ Public Class panAutoTesting
 
         st = ScheduledTestList.getScheduledTest(rowindex)
 
+        ' The test's links go with it, highest id first, as when its ticks are saved.
+        For Each stcu As ScheduledTests_ControlUnits In DataBase.getScheduledTests_ControlUnitsForScheduledTest(st.getID).OrderByDescending(Function(l) l.getID())
+            ScheduledTests_ControlUnitsList.deleteScheduledTests_ControlUnits(stcu)
+        Next
+        For Each std As ScheduledTests_Devices In DataBase.getScheduledTests_DevicesForScheduledTest(st.getID).OrderByDescending(Function(l) l.getID())
+            ScheduledTests_DevicesList.deleteScheduledTests_Devices(std)
+        Next
         ScheduledTestList.deleteScheduledTest(st)
         dgvScheduledTests.DataSource = ScheduledTestList.scheduledTestsBindingList
 
@@ -319,8 +326,9 @@ Public Class panAutoTesting
             allstcu = DataBase.getScheduledTests_ControlUnitsForScheduledTest(st.getID)
             ' All stored links for this test are removed before the ticked ones are added. This
             ' keeps the stored set equal to the ticked set: unticked items lose their link and
-            ' nothing is added twice.
-            For Each stcu In allstcu
+            ' nothing is added twice. A delete renumbers the rows above it, so the highest id goes
+            ' first and the ids still to delete stay as read.
+            For Each stcu In allstcu.OrderByDescending(Function(l) l.getID())
                 Cursor.Current = Cursors.WaitCursor
                 ScheduledTests_ControlUnitsList.deleteScheduledTests_ControlUnits(stcu)
 
@@ -336,7 +344,7 @@ Public Class panAutoTesting
 
             'first, clear out button for this test completely
             allstd = DataBase.getScheduledTests_DevicesForScheduledTest(st.getID)
-            For Each std In allstd
+            For Each std In allstd.OrderByDescending(Function(l) l.getID())
                 Cursor.Current = Cursors.WaitCursor
                 ScheduledTests_DevicesList.deleteScheduledTests_Devices(std)
 

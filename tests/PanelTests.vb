@@ -130,12 +130,25 @@ Public Class PanelTests
                    p.dtpNextScheduledTest.Value = start
                    Ui.PressEnter(p.dtpNextScheduledTest)
                    Assert.Equal(start, ScheduledTestList.getScheduledTest(first).getScheduledStartTime())
+                   For Each n As TreeNode In unitNode.Nodes
+                       n.Checked = True
+                   Next
+                   Ui.PressEnter(p.tvDevicesToTest)
+                   Ui.PressEnter(p.tvDevicesToTest)
+                   Dim devices As IEnumerable(Of Integer) = cu.attachedDeviceBindingList.Select(Function(d) d.getID)
+                   Assert.Equal(devices, DataBase.getScheduledTests_DevicesForScheduledTest(first).Select(Function(l) l.getDeviceID).OrderBy(Function(i) i))
+                   Assert.Equal(devices, DataBase.getScheduledTests_DevicesForScheduledTest(first + 1).Select(Function(l) l.getDeviceID))
                    Ui.Click(p.btnBack1)
                    p.dgvScheduledTests.CurrentCell = p.dgvScheduledTests.Rows(first + 1).Cells(0)
                    Ui.PressEnter(p.dgvScheduledTests)
                    Assert.NotEqual(start, ScheduledTestList.getScheduledTest(first + 1).getScheduledStartTime())
 
-                   For Each row As Integer In {first + 2, first + 1, first}
+                   p.dgvScheduledTests.CurrentCell = p.dgvScheduledTests.Rows(first).Cells(0)
+                   Ui.Click(p.btnDeleteScheduledTest)
+                   Assert.Equal("Monthly", ScheduledTestList.getScheduledTest(first).getSTName())
+                   Assert.Equal(devices, DataBase.getScheduledTests_DevicesForScheduledTest(first).Select(Function(l) l.getDeviceID))
+                   Assert.Equal({cu.getID}, DataBase.getScheduledTests_ControlUnitsForScheduledTest(first).Select(Function(l) l.getCuID))
+                   For Each row As Integer In {first + 1, first}
                        p.dgvScheduledTests.CurrentCell = p.dgvScheduledTests.Rows(row).Cells(0)
                        shown = current()
                        Ui.Click(p.btnDeleteScheduledTest)

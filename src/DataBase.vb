@@ -8,7 +8,8 @@ Imports System.Runtime.Serialization
 ''' <summary>
 ''' Data access for the Access file. Every write opens its own connection. Every get call reloads
 ''' its table from the file and replaces the module copy. Write failures are only written to the
-''' console, so callers get no signal that a row was not saved.
+''' console, so callers get no signal that a row was not saved; adding a device, which
+''' Configuration Tools reports, also passes the failure on.
 ''' </summary>
 Module DataBase
     'Get tables from database
@@ -309,6 +310,7 @@ Module DataBase
             o.Close()
         Catch ex As Exception
             Console.WriteLine("An error occurred while adding a device. " & ex.Message)
+            Throw
         End Try
 
     End Sub

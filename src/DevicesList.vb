@@ -51,6 +51,7 @@ Module DevicesList
 
         Catch ex As Exception
             Console.WriteLine("error adding device: " + ex.Message)
+            Throw
         End Try
 
         'add to linking table so we know what controlunit an device belongs to

@@ -235,8 +235,10 @@ Public Class panConfigTools
                 End If
             End If
         Catch ex As Exception
-            ' Failures are written only to the console, and no message reaches the user.
+            ' Failures are written to the console and shown to the user.
             Console.WriteLine("Error adding device. " & ex.Message)
+            System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Default
+            MsgBox("Error adding device. " & ex.Message)
         End Try
 
     End Sub

@@ -15,7 +15,7 @@ Module ControlUnitList
         Return controlUnitsBindingList
     End Function
 
-    Public Function getUnitControl(ByVal id As Integer) As ControlUnit
+    Public Function getControlUnit(ByVal id As Integer) As ControlUnit
         Dim ctu As ControlUnit
         Try
             ' create a binding list

@@ -308,7 +308,7 @@ Public Class panAutoTesting
 
                     'this is a control unit, if it is checked, add the id to the list
                     If tnDevice.Checked = True Then
-                        cu = ControlUnitList.getUnitControl(tnDevice.Tag)
+                        cu = ControlUnitList.getControlUnit(tnDevice.Tag)
                         cuList.Add(cu)
                     End If
 

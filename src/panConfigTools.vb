@@ -595,7 +595,7 @@ Public Class panConfigTools
         ' case-sensitive match is selected and the search stops. Selecting raises AfterSelect,
         ' which fills the details panel.
         For Each n As TreeNode In Me.tvSelectDeviceToEdit.Nodes(0).Nodes
-            cu = ControlUnitList.getUnitControl(n.Tag)
+            cu = ControlUnitList.getControlUnit(n.Tag)
             If Not cu Is Nothing Then
                 If mtbSearch.Text = cu.getName() Then
                     Me.tvSelectDeviceToEdit.SelectedNode = n

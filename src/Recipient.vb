@@ -175,7 +175,7 @@ Public Class Recipient
     Public Sub setEmailFormat(ByVal newemailformat As Integer)
         intEmailFormat = newemailformat
     End Sub
-    Public Sub setSendOnInhbitmodeRepor(ByVal newinhibit As Boolean)
+    Public Sub setSendOnInhbitmodeReport(ByVal newinhibit As Boolean)
         boolSendOnInhbitTest = newinhibit
     End Sub
 

@@ -35,7 +35,7 @@ Public Class ScheduledTests_Devices
         scheduledTestID = newID
     End Sub
 
-    Sub setDeviceIDID(ByVal newID As Integer)
+    Sub setDeviceID(ByVal newID As Integer)
         deviceID = newID
     End Sub
 

@@ -56,7 +56,7 @@ Public Class panReporting
         recipient.setEmailAddress(dgvRecipients.Rows(e.RowIndex).Cells(1).Value.ToString())
         recipient.setSendDurationTestReport(CBool(dgvRecipients.Rows(e.RowIndex).Cells(3).Value))
         recipient.setSendOnFunctionalTestReport(CBool(dgvRecipients.Rows(e.RowIndex).Cells(2).Value))
-        recipient.setSendOnInhbitmodeRepor(CBool(dgvRecipients.Rows(e.RowIndex).Cells(4).Value))
+        recipient.setSendOnInhbitmodeReport(CBool(dgvRecipients.Rows(e.RowIndex).Cells(4).Value))
         RecipientList.updateRecipient(recipient)
     End Sub
 

@@ -7,7 +7,7 @@ Public Class ControlUnit
     'Variables
     Private intID As Integer = 0  ' ControlUnit ID
     Private strName As String = "default control unit"   ' name
-    Private intStatus As Integer = 0   ' 0 ("Info")- 1("billions::warning") - 2("critical")
+    Private intStatus As Integer = 0   ' 0 ("Info")- 1("warning") - 2("critical")
     Private attachedDeviceCount As Integer   ' expects the # of devices configured w/ the cu 
     ' to be allocated an ID automatically;
     ' these ID numbers will be used as a respective index for the array objects

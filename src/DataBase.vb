@@ -424,7 +424,7 @@ Module DataBase
                 sqlStringAfterLast = "DELETE FROM ControlUnits_Devices WHERE id=" & cud.getID() & ";"
 
                 sqlDeleteControlUnit_Devices = New OleDbCommand(sqlStringAfterLast, o)
-                Dim test As Integer = sqlDeleteControlUnit_Devices.ExecuteNonQuery()
+                sqlDeleteControlUnit_Devices.ExecuteNonQuery()
 
                 System.Threading.Thread.Sleep(2000)
                 ControlUnits_DevicesList.refreshControlUnits_DevicesBindingList()
@@ -538,7 +538,7 @@ Module DataBase
                 sqlString = "DELETE FROM Users WHERE id=" & u.getID() & ";"
 
                 sqlDeleteuser = New OleDbCommand(sqlString, o)
-                Dim test As Integer = sqlDeleteuser.ExecuteNonQuery()
+                sqlDeleteuser.ExecuteNonQuery()
 
                 ' The pause comes before the list is reloaded. Jet may not show writes made on one
                 ' connection to another at once, so a shorter pause can let the reload still see
@@ -650,7 +650,7 @@ Module DataBase
                 sqlString = "DELETE FROM Reports WHERE id=" & r.getID() & ";"
 
                 sqlDeleteReport = New OleDbCommand(sqlString, o)
-                Dim test As Integer = sqlDeleteReport.ExecuteNonQuery()
+                sqlDeleteReport.ExecuteNonQuery()
 
                 System.Threading.Thread.Sleep(1000)
                 ReportList.refreshReportsBindingList()
@@ -745,7 +745,7 @@ Module DataBase
                 sqlString = "DELETE FROM Recipients WHERE id=" & r.getID() & ";"
 
                 sqlDeleteRecipient = New OleDbCommand(sqlString, o)
-                Dim test As Integer = sqlDeleteRecipient.ExecuteNonQuery()
+                sqlDeleteRecipient.ExecuteNonQuery()
 
                 System.Threading.Thread.Sleep(2000)
                 RecipientList.refreshRecipientsBindingList()
@@ -848,7 +848,7 @@ Module DataBase
                 sqlString = "DELETE FROM ScheduledTests WHERE id=" & s.getID() & ";"
 
                 sqlDeleteScheduledTest = New OleDbCommand(sqlString, o)
-                Dim test As Integer = sqlDeleteScheduledTest.ExecuteNonQuery()
+                sqlDeleteScheduledTest.ExecuteNonQuery()
 
                 System.Threading.Thread.Sleep(2000)
                 ScheduledTestList.refreshScheduledTestsBindingList()
@@ -959,7 +959,7 @@ Module DataBase
                 sqlString = "DELETE FROM Maps WHERE id=" & m.getId() & ";"
 
                 sqlDelete = New OleDbCommand(sqlString, o)
-                Dim test As Integer = sqlDelete.ExecuteNonQuery()
+                sqlDelete.ExecuteNonQuery()
 
                 System.Threading.Thread.Sleep(2000)
                 MapList.refreshMapsBindingList()
@@ -1054,7 +1054,7 @@ Module DataBase
                 sqlString = "DELETE FROM ControlUnits WHERE id=" & c.getID() & ";"
 
                 sqlDelete = New OleDbCommand(sqlString, o)
-                Dim test As Integer = sqlDelete.ExecuteNonQuery()
+                sqlDelete.ExecuteNonQuery()
 
                 System.Threading.Thread.Sleep(2000)
                 ControlUnitList.refreshControlUnitsBindingList()
@@ -1250,7 +1250,7 @@ Module DataBase
                 sqlStringAfterLast = "DELETE FROM ScheduledTests_Devices WHERE id=" & s.getID() & ";"
 
                 sqlDeleteScheduledTests = New OleDbCommand(sqlStringAfterLast, o)
-                Dim test As Integer = sqlDeleteScheduledTests.ExecuteNonQuery()
+                sqlDeleteScheduledTests.ExecuteNonQuery()
 
                 System.Threading.Thread.Sleep(2000)
                 ScheduledTests_DevicesList.refreshScheduledTests_DevicesBindingList()
@@ -1351,7 +1351,7 @@ Module DataBase
                 sqlStringAfterLast = "DELETE FROM ScheduledTests_ControlUnits WHERE id=" & s.getID() & ";"
 
                 sqlDeleteScheduledTests = New OleDbCommand(sqlStringAfterLast, o)
-                Dim test As Integer = sqlDeleteScheduledTests.ExecuteNonQuery()
+                sqlDeleteScheduledTests.ExecuteNonQuery()
 
                 System.Threading.Thread.Sleep(2000)
                 ScheduledTests_ControlUnitsList.refreshScheduledTests_ControlUnitsBindingList()

@@ -551,8 +551,8 @@ Module DataBase
                 ' The saved list was filled highest id first. Reading it from the end re-adds rows
                 ' lowest original id first.
                 While (numOfDeletes >= 1)
-                    Dim dev As User = CType(listForResettingSecondTime.Item(numOfDeletes - 1), User)
-                    UsersList.addUser(dev)
+                    Dim usr As User = CType(listForResettingSecondTime.Item(numOfDeletes - 1), User)
+                    UsersList.addUser(usr)
                     numOfDeletes -= 1
                 End While
 
@@ -750,8 +750,8 @@ Module DataBase
                 System.Threading.Thread.Sleep(2000)
                 RecipientList.refreshRecipientsBindingList()
                 While (numOfDeletes >= 1)
-                    Dim rrr As Recipient = CType(listForResettingSecondTime.Item(numOfDeletes - 1), Recipient)
-                    RecipientList.addRecipient(rrr)
+                    Dim rec As Recipient = CType(listForResettingSecondTime.Item(numOfDeletes - 1), Recipient)
+                    RecipientList.addRecipient(rec)
                     numOfDeletes -= 1
                 End While
             Else
@@ -1464,13 +1464,13 @@ Module DataBase
         Try
 
             Dim sqlQueryScheduledTests_Devices = "SELECT * from ScheduledTests_Devices where scheduledTestID = " & scheduledTestID
-            Dim daS_CU As New OleDbDataAdapter(sqlQueryScheduledTests_Devices, connStr)
-            Dim dtS_CU = New DataTable
-            daS_CU.Fill(dtS_CU)
+            Dim daS_Dev As New OleDbDataAdapter(sqlQueryScheduledTests_Devices, connStr)
+            Dim dtS_Dev = New DataTable
+            daS_Dev.Fill(dtS_Dev)
             Dim s_Dev_BindingList As New BindingList(Of ScheduledTests_Devices)
             Dim d As ScheduledTests_Devices
-            For i As Integer = 0 To dtS_CU.Rows.Count - 1
-                d = New ScheduledTests_Devices(CInt(dtS_CU.Rows(i).Item("id")), CInt(dtS_CU.Rows(i).Item("scheduledTestID")), CInt(dtS_CU.Rows(i).Item("deviceID")))
+            For i As Integer = 0 To dtS_Dev.Rows.Count - 1
+                d = New ScheduledTests_Devices(CInt(dtS_Dev.Rows(i).Item("id")), CInt(dtS_Dev.Rows(i).Item("scheduledTestID")), CInt(dtS_Dev.Rows(i).Item("deviceID")))
                 s_Dev_BindingList.Add(d)
             Next
             Return s_Dev_BindingList
@@ -1489,10 +1489,10 @@ Module DataBase
     Public Function getSingleDeviceForScheduledTestByDevID(deviceID As Integer, scheduledTestID As Integer) As Device
         Try
             Dim sqlQueryScheduledTests_Devices = "SELECT * from ScheduledTests_Devices where scheduledTestID = " & scheduledTestID & " And  deviceID = " & deviceID
-            Dim daS_CU As New OleDbDataAdapter(sqlQueryScheduledTests_Devices, connStr)
-            Dim dtS_CU = New DataTable
-            daS_CU.Fill(dtS_CU)
-            If (dtS_CU.Rows.Count > 0) Then
+            Dim daS_Dev As New OleDbDataAdapter(sqlQueryScheduledTests_Devices, connStr)
+            Dim dtS_Dev = New DataTable
+            daS_Dev.Fill(dtS_Dev)
+            If (dtS_Dev.Rows.Count > 0) Then
                 Dim d As Device = DevicesList.deviceBindingList.Item(deviceID)
                 Return d
             Else
